@@ -1,0 +1,90 @@
+' Each test shows the real form in a new temporary folder made current, as the program starts
+' in the folder that holds its data files.
+Public Class FormTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly startDir As String = CurDir()
+    Private ReadOnly forms As New List(Of Form)
+
+    Public Sub New()
+        Directory.CreateDirectory(dir)
+        ChDir(dir)
+    End Sub
+
+    ' A form with unsaved edits would ask to save on Close, so every form is disposed instead.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In forms
+            f.Dispose()
+        Next
+        ChDir(startDir)
+        Directory.Delete(dir, True)
+    End Sub
+
+    Private Function OpenForm() As Form
+        Dim f As New frmSelStartup
+        forms.Add(f)
+        f.Show()
+        Return f
+    End Function
+
+    Private Sub WriteFile(ByVal name As String, ByVal text As String)
+        File.WriteAllText(Path.Combine(dir, name), text)
+    End Sub
+
+    Private Function Script(ByVal name As String, ByVal body As String) As String
+        Dim file As String = Path.Combine(dir, name)
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        WriteFile(file, "#!/bin/sh" & vbLf & body & vbLf)
+        Process.Start("chmod", "+x """ & file & """").WaitForExit()
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub LoadFillsRowsSelectionAndAutoStart()
+        WriteFile("Startup.dat", "#FALSE#,"" "",""one""" & vbCrLf & "#TRUE#,""C:\apps\two.exe"",""two""" & vbCrLf &
+                  "#FALSE#,"" "",""""" & vbCrLf & "1,#TRUE#" & vbCrLf)
+        Dim f As Form = OpenForm()
+
+        Assert.Equal("one", f.Controls("txtModel1").Text)
+        Assert.Equal("C:\apps\two.exe", f.Controls("txtApl2").Text)
+        Assert.True(CType(f.Controls("rdbtnSTsel2"), RadioButton).Checked)
+        Assert.False(CType(f.Controls("rdbtnSTsel1"), RadioButton).Checked)
+        Assert.True(CType(f.Controls("chbStartup"), CheckBox).Checked)
+    End Sub
+
+    <Fact>
+    Public Sub LoadFallsBackToBackupFile()
+        WriteFile("StartupBk.dat", "#FALSE#,"" "",""""" & vbCrLf & "#FALSE#,"" "",""""" & vbCrLf &
+                  "#TRUE#,""C:\backup.exe"",""from backup""" & vbCrLf & "2,#FALSE#" & vbCrLf)
+        Dim f As Form = OpenForm()
+
+        Assert.Equal("from backup", f.Controls("txtModel3").Text)
+        Assert.Equal("C:\backup.exe", f.Controls("txtApl3").Text)
+        Assert.True(CType(f.Controls("rdbtnSTsel3"), RadioButton).Checked)
+        Assert.False(CType(f.Controls("chbStartup"), CheckBox).Checked)
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesBothFilesThatLoadBackAndNothingWithoutSelection()
+        Dim noSelection As String = "#FALSE#,"" "",""""" & vbCrLf & "#FALSE#,"" "",""""" & vbCrLf &
+                                    "#FALSE#,"" "",""""" & vbCrLf & "255,#FALSE#" & vbCrLf
+        WriteFile("Startup.dat", noSelection)
+        Dim f As Form = OpenForm()
+        f.Controls("txtModel1").Text = "edited"
+        CType(f.Controls("btnSave"), Button).PerformClick()
+        Assert.Equal(noSelection, File.ReadAllText(Path.Combine(dir, "Startup.dat")))
+        Assert.False(File.Exists(Path.Combine(dir, "StartupBk.dat")))
+
+        f.Controls("txtApl2").Text = "C:\apps\two.exe"
+        CType(f.Controls("rdbtnSTsel2"), RadioButton).Checked = True
+        CType(f.Controls("btnSave"), Button).PerformClick()
+        Assert.Equal(File.ReadAllText(Path.Combine(dir, "Startup.dat")), File.ReadAllText(Path.Combine(dir, "StartupBk.dat")))
+
+        Dim loaded As Form = OpenForm()
+        Assert.Equal("edited", loaded.Controls("txtModel1").Text)
+        Assert.Equal("C:\apps\two.exe", loaded.Controls("txtApl2").Text)
+        Assert.True(CType(loaded.Controls("rdbtnSTsel2"), RadioButton).Checked)
+    End Sub
+
+End Class
