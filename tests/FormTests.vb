@@ -65,15 +65,16 @@ Public Class FormTests
         Assert.False(CType(f.Controls("chbStartup"), CheckBox).Checked)
     End Sub
 
+    Private Const NoSelection As String = "#FALSE#,"" "",""""" & vbCrLf & "#FALSE#,"" "",""""" & vbCrLf &
+                                          "#FALSE#,"" "",""""" & vbCrLf & "255,#FALSE#" & vbCrLf
+
     <Fact>
     Public Sub SaveWritesBothFilesThatLoadBackAndNothingWithoutSelection()
-        Dim noSelection As String = "#FALSE#,"" "",""""" & vbCrLf & "#FALSE#,"" "",""""" & vbCrLf &
-                                    "#FALSE#,"" "",""""" & vbCrLf & "255,#FALSE#" & vbCrLf
-        WriteFile("Startup.dat", noSelection)
+        WriteFile("Startup.dat", NoSelection)
         Dim f As Form = OpenForm()
         f.Controls("txtModel1").Text = "edited"
         CType(f.Controls("btnSave"), Button).PerformClick()
-        Assert.Equal(noSelection, File.ReadAllText(Path.Combine(dir, "Startup.dat")))
+        Assert.Equal(NoSelection, File.ReadAllText(Path.Combine(dir, "Startup.dat")))
         Assert.False(File.Exists(Path.Combine(dir, "StartupBk.dat")))
 
         f.Controls("txtApl2").Text = "C:\apps\two.exe"
@@ -85,6 +86,44 @@ Public Class FormTests
         Assert.Equal("edited", loaded.Controls("txtModel1").Text)
         Assert.Equal("C:\apps\two.exe", loaded.Controls("txtApl2").Text)
         Assert.True(CType(loaded.Controls("rdbtnSTsel2"), RadioButton).Checked)
+    End Sub
+
+    <Fact>
+    Public Sub StartSelectedRunsPickedProgramInItsFolderAndWaits()
+        Script("app/run.sh", "sleep 1; pwd > ../mark")
+        WriteFile("Startup.dat", NoSelection)
+        Dim f As Form = OpenForm()
+        f.Controls("txtApl1").Text = dir & "/app\run.sh"
+        f.Controls("txtApl2").Text = ""
+        CType(f.Controls("rdbtnSTsel2"), RadioButton).Checked = True
+        CType(f.Controls("btnStart"), Button).PerformClick()
+        Assert.False(File.Exists(Path.Combine(dir, "mark")))
+
+        CType(f.Controls("rdbtnSTsel1"), RadioButton).Checked = True
+        CType(f.Controls("btnStart"), Button).PerformClick()
+        Assert.Equal(Path.Combine(dir, "app"), File.ReadAllText(Path.Combine(dir, "mark")).Trim())
+        Assert.Contains("/app\run.sh", File.ReadAllText(Path.Combine(dir, "Startup.dat")))
+        Assert.True(f.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AutoStartWithArgumentOneRunsPickedProgram()
+        Script("app/run.sh", "pwd > ../mark")
+        WriteFile("Startup.dat", "#TRUE#,""" & dir & "/app\run.sh"",""""" & vbCrLf & "#FALSE#,"" "",""""" & vbCrLf &
+                  "#FALSE#,"" "",""""" & vbCrLf & "0,#TRUE#" & vbCrLf)
+        Dim mark As String = Path.Combine(dir, "mark")
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+
+        Using child As Process = Process.Start("mono", """" & New Uri(GetType(frmSelStartup).Assembly.CodeBase).LocalPath & """ 1")
+            While Not File.Exists(mark) AndAlso watch.Elapsed.TotalSeconds < 30
+                Threading.Thread.Sleep(100)
+            End While
+            If Not child.HasExited Then
+                child.Kill()
+            End If
+            child.WaitForExit()
+        End Using
+        Assert.True(File.Exists(mark))
     End Sub
 
 End Class
