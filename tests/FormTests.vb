@@ -126,4 +126,16 @@ Public Class FormTests
         Assert.True(File.Exists(mark))
     End Sub
 
+    <Fact>
+    Public Sub ShowHelpRunsWordpadWithManualAndReturnsToStartFolder()
+        WriteFile("StUpSel取扱説明.rtf", "{\rtf1 manual}")
+        Script("C:/Program Files/Windows NT/Accessories/wordpad", "echo ""$1"" > """ & dir & "/arg""")
+        WriteFile("Startup.dat", NoSelection)
+        Dim f As Form = OpenForm()
+        f.ContextMenuStrip.Items("ShowHelpHToolStripMenuItem").PerformClick()
+
+        Assert.Equal(Path.Combine(dir, "StUpSel取扱説明.rtf"), File.ReadAllText(Path.Combine(dir, "arg")).Trim())
+        Assert.Equal(dir, CurDir())
+    End Sub
+
 End Class
