@@ -32,13 +32,12 @@ Public Class FormTests
         File.WriteAllText(Path.Combine(dir, name), text)
     End Sub
 
-    Private Function Script(ByVal name As String, ByVal body As String) As String
+    Private Sub Script(ByVal name As String, ByVal body As String)
         Dim file As String = Path.Combine(dir, name)
         Directory.CreateDirectory(Path.GetDirectoryName(file))
         WriteFile(file, "#!/bin/sh" & vbLf & body & vbLf)
         Process.Start("chmod", "+x """ & file & """").WaitForExit()
-        Return file
-    End Function
+    End Sub
 
     <Fact>
     Public Sub LoadFillsRowsSelectionAndAutoStart()
