@@ -80,7 +80,7 @@ Public Class frmSelStartup
 
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         Call SaveStartup()
-        XEDITF = False
+        If STsel < NUM Then XEDITF = False
 
         Call ExecuteApplication()
 
@@ -204,7 +204,7 @@ Err1:
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Call SaveStartup()
-        XEDITF = False
+        If STsel < NUM Then XEDITF = False
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -218,8 +218,8 @@ Err1:
         Dim wk As String
         If OrgFlg Then Exit Sub
 
-        ' 255 means no row is selected. In that case nothing is written, so the files are never
-        ' saved without a selection.
+        ' 255 means no row is selected. In that case a message says so and nothing is written, so
+        ' the files are never saved without a selection; Save and Start Selected keep the edits marked.
         STsel = 255
         For i = 0 To 2
             If rdbtnSTsel(i).Checked Then
@@ -229,6 +229,7 @@ Err1:
 
         '間違った処理をしないよう、エラーとする
         If STsel >= 3 Then
+            MsgBox("Not saved: no application is selected !")
             Exit Sub
         End If
         On Error GoTo Err1

@@ -39,6 +39,22 @@ Public Class FormTests
         Process.Start("chmod", "+x """ & file & """").WaitForExit()
     End Sub
 
+    ' Runs the action, answering No to each message box that it shows, and returns their count.
+    Private Function Answer(ByVal action As Action) As Integer
+        Dim count As Integer = 0
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) Not forms.Contains(o)).ToList()
+                                           box.DialogResult = DialogResult.No
+                                           count += 1
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return count
+    End Function
+
     <Fact>
     Public Sub LoadFillsRowsSelectionAndAutoStart()
         WriteFile("Startup.dat", "#FALSE#,"" "",""one""" & vbCrLf & "#TRUE#,""C:\apps\two.exe"",""two""" & vbCrLf &
@@ -72,9 +88,13 @@ Public Class FormTests
         WriteFile("Startup.dat", NoSelection)
         Dim f As Form = OpenForm()
         f.Controls("txtModel1").Text = "edited"
-        CType(f.Controls("btnSave"), Button).PerformClick()
+        Assert.Equal(1, Answer(Sub() CType(f.Controls("btnSave"), Button).PerformClick()))
         Assert.Equal(NoSelection, File.ReadAllText(Path.Combine(dir, "Startup.dat")))
         Assert.False(File.Exists(Path.Combine(dir, "StartupBk.dat")))
+        Assert.Equal(1, Answer(Sub() f.Close()))
+
+        f = OpenForm()
+        f.Controls("txtModel1").Text = "edited"
 
         f.Controls("txtApl2").Text = "C:\apps\two.exe"
         CType(f.Controls("rdbtnSTsel2"), RadioButton).Checked = True
