@@ -20,7 +20,7 @@ Public Class frmSelStartup
 
     Private Sub frmSelStartup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Call SetArrayGPIB()
+        Call SetControlArrays()
         DirMain = GetDirMain()
         FileStartup = DirMain & "\Startup.dat"
         FileStartBk = DirMain & "\StartupBk.dat"
@@ -61,7 +61,7 @@ Public Class frmSelStartup
     ''' Builds the control arrays once, so that index i (0 to 2) means row i in every array. The
     ''' Static flag makes later calls return at once.
     ''' </summary>
-    Private Sub SetArrayGPIB()
+    Private Sub SetControlArrays()
         Static flag As Boolean
         If flag Then
             Exit Sub
