@@ -228,7 +228,7 @@ Err1:
         Next i
 
         '間違った処理をしないよう、エラーとする
-        If STsel >= 3 Then
+        If STsel >= NUM Then
             MsgBox("Not saved: no application is selected !")
             Exit Sub
         End If
