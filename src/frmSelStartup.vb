@@ -151,9 +151,7 @@ Err1:
     ''' </summary>
     Private Function GetDirMain() As String
 
-        Dim wk As String
-        wk = CurDir()
-        Return wk
+        Return CurDir()
 
     End Function
 
@@ -173,9 +171,6 @@ Err1:
     End Sub
 
     Private Sub rdbtnSTsel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbtnSTsel1.CheckedChanged, rdbtnSTsel2.CheckedChanged, rdbtnSTsel3.CheckedChanged
-
-        Dim rdbtn As RadioButton = CType(sender, RadioButton)
-        Dim no As Integer = rdbtn.Tag
 
         If OrgFlg = False Then
             XEDITF = True
